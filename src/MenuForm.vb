@@ -244,7 +244,9 @@ Public Class MenuForm
                         ToolStripComboBox1.Items.Clear()
                         While reader.Read()
 
-                            ToolStripComboBox1.Text = reader("bangla").ToString()
+                            ' Set on the hosted ComboBox: Mono's ToolStripComboBox.Text setter raises
+                            ' TextChanged once more with the old, blank text.
+                            ToolStripComboBox1.ComboBox.Text = reader("bangla").ToString()
                         End While
                     End Using
                 End Using

@@ -1,4 +1,4 @@
-Module PathDB
+Module DBconnection
     Public ReadOnly Property ConnectionString As String
         Get
             ' The database file is expected next to the executable. The path is rebuilt on every

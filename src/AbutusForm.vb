@@ -1,0 +1,6 @@
+Public Class AbutusForm
+
+    Private Sub AbutusForm_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
+        MenuForm.Enabled = True
+    End Sub
+End Class
