@@ -63,11 +63,6 @@ Public Module Ui
         Next
     End Sub
 
-    ''' <summary>Lets the shown forms handle their pending messages, as the message loop would.</summary>
-    Public Sub Pump()
-        Application.DoEvents()
-    End Sub
-
     Public ReadOnly Property DbPath As String
         Get
             Return Path.Combine(Application.StartupPath, "DBbakup.accdb")
