@@ -22,6 +22,14 @@ Partial Class FristWeight
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.LiveWeightlabel = New System.Windows.Forms.Label()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Button3 = New System.Windows.Forms.Button()
+        Me.Button4 = New System.Windows.Forms.Button()
+        Me.SerialPort1 = New System.IO.Ports.SerialPort(Me.components)
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -730,11 +738,62 @@ Partial Class FristWeight
         Me.TextBox3.Size = New System.Drawing.Size(180, 20)
         Me.TextBox3.TabIndex = 73
         '
+        'LiveWeightlabel
+        '
+        Me.LiveWeightlabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.LiveWeightlabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 20.0!, System.Drawing.FontStyle.Bold)
+        Me.LiveWeightlabel.Location = New System.Drawing.Point(127, 430)
+        Me.LiveWeightlabel.Name = "LiveWeightlabel"
+        Me.LiveWeightlabel.Size = New System.Drawing.Size(180, 40)
+        Me.LiveWeightlabel.TabIndex = 74
+        Me.LiveWeightlabel.Text = "0"
+        Me.LiveWeightlabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(447, 437)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(80, 26)
+        Me.Button1.TabIndex = 75
+        Me.Button1.Text = "Weight"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'Button4
+        '
+        Me.Button4.Location = New System.Drawing.Point(537, 437)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(80, 26)
+        Me.Button4.TabIndex = 76
+        Me.Button4.Text = "New"
+        Me.Button4.UseVisualStyleBackColor = True
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(627, 437)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(80, 26)
+        Me.Button2.TabIndex = 77
+        Me.Button2.Text = "Print"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
+        'Button3
+        '
+        Me.Button3.Location = New System.Drawing.Point(717, 437)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(80, 26)
+        Me.Button3.TabIndex = 78
+        Me.Button3.Text = "Report"
+        Me.Button3.UseVisualStyleBackColor = True
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 200
+        '
         'FristWeight
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(960, 440)
+        Me.ClientSize = New System.Drawing.Size(960, 490)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.ComboBox1)
         Me.Controls.Add(Me.Label2)
@@ -809,6 +868,11 @@ Partial Class FristWeight
         Me.Controls.Add(Me.kglabel)
         Me.Controls.Add(Me.Label37)
         Me.Controls.Add(Me.TextBox3)
+        Me.Controls.Add(Me.LiveWeightlabel)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Button4)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Button3)
         Me.Name = "FristWeight"
         Me.Text = "Weight"
         Me.ResumeLayout(False)
@@ -890,4 +954,11 @@ Partial Class FristWeight
     Friend WithEvents kglabel As Label
     Friend WithEvents Label37 As Label
     Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents LiveWeightlabel As Label
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Button3 As Button
+    Friend WithEvents Button4 As Button
+    Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
+    Friend WithEvents Timer1 As Timer
 End Class

@@ -8,7 +8,7 @@ Module VeriTOtexModiul
     ''' weights and prices are neither parsed nor checked here, and an empty box gives an empty
     ''' field.
     ''' </summary>
-    Private Sub SendDATA()
+    Public Sub SendDATA()
         weightIDTXT = FristWeight.ComboBox1.Text
         truckNOTXT = FristWeight.ComboBox2.Text
         WheelTXT = FristWeight.ComboBox3.Text
