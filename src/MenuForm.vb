@@ -118,6 +118,7 @@ Public Class MenuForm
 
     Private Sub AddReceiverToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AddReceiverToolStripMenuItem.Click
         Me.Enabled = False
+        ReceiverForm.Show()
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
