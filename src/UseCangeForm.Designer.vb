@@ -22,16 +22,45 @@ Partial Class UseCangeForm
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
+        Me.Label1 = New Label()
+        Me.ComboBox1 = New ComboBox()
+        Me.Label2 = New Label()
+        Me.TextBox1 = New TextBox()
+        Me.Button1 = New Button()
         Me.SuspendLayout()
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New Point(12, 18)
+        Me.Label1.Text = "User Name"
+        Me.ComboBox1.DropDownStyle = ComboBoxStyle.DropDownList
+        Me.ComboBox1.Location = New Point(110, 15)
+        Me.ComboBox1.Size = New Size(250, 20)
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New Point(12, 48)
+        Me.Label2.Text = "New Password"
+        Me.TextBox1.Location = New Point(110, 45)
+        Me.TextBox1.PasswordChar = ChrW(42)
+        Me.TextBox1.Size = New Size(250, 20)
+        Me.Button1.Location = New Point(280, 75)
+        Me.Button1.Size = New Size(80, 30)
+        Me.Button1.Text = "Save"
         '
         'UseCangeForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(400, 250)
+        Me.ClientSize = New System.Drawing.Size(372, 120)
+        Me.Controls.AddRange(New Control() {Me.Label1, Me.ComboBox1, Me.Label2, Me.TextBox1, Me.Button1})
         Me.Name = "UseCangeForm"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Change Password"
         Me.ResumeLayout(False)
+        Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents ComboBox1 As ComboBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents Button1 As Button
 End Class

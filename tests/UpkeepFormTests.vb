@@ -86,4 +86,51 @@ Public Class UpkeepFormTests
                 Assert.Equal(1L, Ui.Scalar("SELECT COUNT(*) FROM Weight_Price_Table"))
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub OperatorFormRefusesATakenNameAndTheAddedOperatorLogsIn()
+        Ui.Run(
+            Sub()
+                Ui.LogIn("admin", "admin")
+                Ui.Forms.MenuForm.AddNewOperatorToolStripMenuItem.PerformClick()
+                Dim form As Weight_Manege.OperatorForm = Ui.Forms.OperatorForm
+                form.TextBox1.Text = "admin"
+                form.TextBox2.Text = "x"
+                form.Button2.PerformClick()
+                Assert.Equal("এই ইউজার নাম আগে থেকেই আছে।", Ui.Messages.Last())
+
+                form.TextBox1.Text = "karim"
+                form.TextBox2.Text = "1234"
+                form.Button2.PerformClick()
+                Assert.Equal(Added & "2", Ui.Messages.Last())
+                Assert.Equal(1L, Ui.Scalar("SELECT COUNT(*) FROM Operator_Table WHERE User_Name = 'admin'"))
+                form.Close()
+
+                Ui.Forms.MenuForm.LogoutToolStripMenuItem.PerformClick()
+                Ui.LogIn("karim", "1234")
+                Assert.Equal("karim", Ui.Forms.MenuForm.Label1.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UseCangeFormSetsThePickedOperatorsPassword()
+        Ui.Run(
+            Sub()
+                Ui.Exec("INSERT INTO Operator_Table VALUES (2, 'karim', '1234')")
+                Ui.LogIn("admin", "admin")
+                Ui.Forms.MenuForm.ChangePasswordToolStripMenuItem.PerformClick()
+                Dim form As Weight_Manege.UseCangeForm = Ui.Forms.UseCangeForm
+                form.ComboBox1.SelectedItem = "karim"
+                form.TextBox1.Text = "9999"
+                form.Button1.PerformClick()
+                form.Close()
+
+                Ui.Forms.MenuForm.LogoutToolStripMenuItem.PerformClick()
+                Ui.LogIn("karim", "1234")
+                Assert.Equal("ইউজার নাম অথবা পাসওয়ার্ড ভুল।", Ui.Messages.Last())
+                Ui.LogIn("karim", "9999")
+                Assert.Equal("karim", Ui.Forms.MenuForm.Label1.Text)
+                Assert.Equal("admin", Ui.Scalar("SELECT Password FROM Operator_Table WHERE User_Name = 'admin'"))
+            End Sub)
+    End Sub
 End Class
