@@ -23,7 +23,7 @@ Public Class FristWeight
 
     Private Sub OpenScale()
         Try
-            Dim port As DataRow = Rows("SELECT Port_Name, Baud_Rate FROM Com_Port_Table WHERE ID = 1").Rows(0)
+            Dim port As DataRow = ListEditor.Rows("SELECT Port_Name, Baud_Rate FROM Com_Port_Table WHERE ID = 1").Rows(0)
             SerialPort1.PortName = port("Port_Name").ToString()
             SerialPort1.BaudRate = CInt(port("Baud_Rate"))
             SerialPort1.Open()
@@ -77,27 +77,10 @@ Public Class FristWeight
 
     Private Sub FillList(combo As ComboBox, query As String, ParamArray values As Object())
         combo.Items.Clear()
-        For Each row As DataRow In Rows(query, values).Rows
+        For Each row As DataRow In ListEditor.Rows(query, values).Rows
             combo.Items.Add(row(0).ToString())
         Next
     End Sub
-
-    Private Function Rows(query As String, ParamArray values As Object()) As DataTable
-        Dim table As New DataTable()
-        Using connection As New OleDbConnection(DBconnection.ConnectionString)
-            Try
-                connection.Open()
-                Dim adapter As New OleDbDataAdapter(query, connection)
-                For Each value As Object In values
-                    adapter.SelectCommand.Parameters.AddWithValue("?", value)
-                Next
-                adapter.Fill(table)
-            Catch ex As Exception
-                MessageBox.Show("ডাটা লোড করতে সমস্যা হয়েছে: " & ex.Message)
-            End Try
-        End Using
-        Return table
-    End Function
 
     ''' <summary>Returns whether the command changed a row; a failure is shown.</summary>
     Private Function Exec(query As String, ParamArray values As Object()) As Boolean
@@ -123,7 +106,7 @@ Public Class FristWeight
     ''' </summary>
     Private Function FillFrom(query As String, picked As ComboBox, ParamArray boxes As Control()) As DataRow
         If picked.SelectedIndex < 0 Then Return Nothing
-        Dim table As DataTable = Rows(query, picked.SelectedItem.ToString())
+        Dim table As DataTable = ListEditor.Rows(query, picked.SelectedItem.ToString())
         If table.Rows.Count = 0 Then Return Nothing
         For i As Integer = 0 To boxes.Length - 1
             boxes(i).Text = table.Rows(0)(i).ToString()
@@ -190,7 +173,7 @@ Public Class FristWeight
     End Sub
 
     Private Sub FirstWeight()
-        Dim serial As Integer = CInt(Rows("SELECT Last_Serial FROM Weight_Serial_TBL WHERE ID = 1").Rows(0)(0)) + 1
+        Dim serial As Integer = CInt(ListEditor.Rows("SELECT Last_Serial FROM Weight_Serial_TBL WHERE ID = 1").Rows(0)(0)) + 1
         ComboBox1.Text = serial.ToString()
         LoadWeightlabel.Text = LiveWeightlabel.Text
         Ldatelabel.Text = Date.Now.ToString("dd/MM/yyyy")
@@ -274,7 +257,7 @@ Public Class FristWeight
     ' closes.
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Form1.TextBox1.Text = ComboBox1.Text
-        Form1.Label1.Text = Rows("SELECT Bill FROM Bill_Design_Table WHERE ID = 1").Rows(0)("Bill").ToString()
+        Form1.Label1.Text = ListEditor.Rows("SELECT Bill FROM Bill_Design_Table WHERE ID = 1").Rows(0)("Bill").ToString()
         Me.Hide()
         Form1.Show()
     End Sub
