@@ -43,7 +43,7 @@ Public Class MenuForm
     End Sub
 
 
-    Private Sub NdWeightToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub NdWeightToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NdWeightToolStripMenuItem1.Click
         Me.Enabled = False
         InterfaceDesignForm.Show()
     End Sub
