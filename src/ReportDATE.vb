@@ -87,7 +87,7 @@ Public Class ReportDATE
         sb.AppendLine("<table><tr>")
         ' Add table headers
         For Each colName As String In selectedCols
-            sb.AppendFormat("<th>{0}</th>", colName)
+            sb.AppendFormat("<th>{0}</th>", dt.Columns(colName).Caption)
         Next
         sb.AppendLine("</tr>")
 

@@ -40,7 +40,7 @@ Public Class SearchForm
                             Me.CheckBox4.Text = reader("Receiver_name").ToString()
                             Me.CheckBox5.Text = reader("Ship_Name").ToString()
                             Me.CheckBox6.Text = reader("Weight_Type").ToString()
-                            Me.CheckBox7.Text = reader("Weight_Price").ToString()
+                            Me.CheckBox7.Text = reader("Material_Price").ToString()
                             Me.CheckBox8.Text = reader("Wheel").ToString()
                         Else
                             MessageBox.Show("No data found for the selected Weight_id.")
@@ -54,11 +54,11 @@ Public Class SearchForm
     End Sub
 
     Private Sub Searchbtn_Click(sender As Object, e As EventArgs) Handles Searchbtn.Click
-        ' Both bounds are midnight and BETWEEN includes them. A Net_weightS value with a time
-        ' later than midnight on the end date falls outside the range. A start date after the end
-        ' date returns nothing.
+        ' Both bounds are midnight and BETWEEN includes them, so the end bound is the midnight after
+        ' the end date: a Net_weightS value with a time on the end date falls inside the range. A
+        ' start date after the end date returns nothing.
         Dim startDate As DateTime = DateTimePicker1.Value.Date
-        Dim endDate As DateTime = DateTimePicker2.Value.Date
+        Dim endDate As DateTime = DateTimePicker2.Value.Date.AddDays(1)
 
         ' Create a list to hold the conditions for the SQL query
         Dim searchConditions As New List(Of String)
@@ -316,9 +316,9 @@ Public Class SearchForm
 
         ' Add columns to the DataTable based on DataGridView headers
         For Each column As DataGridViewColumn In DataGridView1.Columns
-            ' Columns are named by their caption, so two grid columns with the same caption make
-            ' Add throw before the report opens.
-            exportTable.Columns.Add(column.HeaderText)
+            ' Columns keep their database names, which the report's totals look for, and carry
+            ' their captions for its headings.
+            exportTable.Columns.Add(column.Name).Caption = column.HeaderText
         Next
 
         ' Add rows from DataGridView to DataTable
@@ -336,10 +336,48 @@ Public Class SearchForm
 
         ' Create and show the report form
         Dim reportForm As New ReportDATE()
-        ' The report gets a separate table keyed by caption, so changing the grid afterwards does
-        ' not affect an open report.
+        ' The report gets a separate table, so changing the grid afterwards does not affect an open
+        ' report.
         reportForm.GridData = exportTable
         reportForm.Show()
+    End Sub
+
+    ''' <summary>
+    ''' SenderReport reads this form's check boxes to pick its Crystal report.
+    ''' </summary>
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        SenderReport.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Mails the grid's visible columns, the captions first and then one line a row, from the Email
+    ''' settings' address through their SMTP server to the address the user gives.
+    ''' </summary>
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Dim settings As DataRow = SettingRow.Load("Email_Setting_Table")
+        If settings Is Nothing Then Return
+        Dim recipient As String = InputBox("ইমেইল ঠিকানা দিন:", "Send Email", settings("Email").ToString())
+        If String.IsNullOrWhiteSpace(recipient) Then
+            MessageBox.Show("অনুগ্রহ করে একটি ইমেইল ঠিকানা দিন।")
+            Return
+        End If
+
+        Dim columns = DataGridView1.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex)
+        Dim body As New System.Text.StringBuilder()
+        body.AppendLine(String.Join(vbTab, columns.Select(Function(c) c.HeaderText)))
+        For Each row As DataGridViewRow In DataGridView1.Rows
+            If Not row.IsNewRow Then body.AppendLine(String.Join(vbTab, columns.Select(Function(c) row.Cells(c.Index).Value?.ToString())))
+        Next
+
+        Try
+            Using client As New System.Net.Mail.SmtpClient(settings("Smtp_Host").ToString(), CInt(settings("Smtp_Port")))
+                client.Credentials = New System.Net.NetworkCredential(settings("Email").ToString(), settings("Password").ToString())
+                client.Send(settings("Email").ToString(), recipient, "Weight Report", body.ToString())
+            End Using
+            MessageBox.Show("ইমেইল সফলভাবে পাঠানো হয়েছে।")
+        Catch ex As Exception
+            MessageBox.Show("ইমেইল পাঠাতে সমস্যা হয়েছে: " & ex.Message)
+        End Try
     End Sub
 
     Private Sub LoadWeightData()
