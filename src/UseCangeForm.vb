@@ -16,10 +16,6 @@ Public Class UseCangeForm
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        If String.IsNullOrWhiteSpace(TextBox1.Text) Then
-            MessageBox.Show("অনুগ্রহ করে নতুন পাসওয়ার্ড দিন।")
-        Else
-            ListEditor.Update("UPDATE Operator_Table SET [Password] = ? WHERE User_Name = ?", TextBox1.Text, ComboBox1.Text)
-        End If
+        ListEditor.Update("UPDATE Operator_Table SET [Password] = ? WHERE User_Name = ?", TextBox1.Text, ComboBox1.Text)
     End Sub
 End Class
