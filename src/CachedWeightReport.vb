@@ -94,13 +94,11 @@ Public Class CachedWeightReport
 End Class
 
 ''' <summary>
-''' The same wrapper as WeightReport1, over WeightReport.rpt, the report CachedWeightReport creates.
+''' WeightReport1's wrapper over WeightReport.rpt, the report CachedWeightReport creates; only the
+''' resource names differ.
 ''' </summary>
 Public Class WeightReport
-    Inherits ReportClass
-
-    Public Sub New()
-    End Sub
+    Inherits WeightReport1
 
     Public Overrides Property ResourceName() As String
         Get
@@ -111,60 +109,13 @@ Public Class WeightReport
         End Set
     End Property
 
-    Public Overrides Property NewGenerator() As Boolean
-        Get
-            Return True
-        End Get
-        Set(ByVal value As Boolean)
-            ' Do nothing
-        End Set
-    End Property
-
     Public Overrides Property FullResourceName() As String
         Get
-            ' Namespace plus file name. This must equal the manifest resource name of the embedded
-            ' report.
             Return "Weight_Manege.WeightReport.rpt"
         End Get
         Set(ByVal value As String)
             ' Do nothing
         End Set
-    End Property
-
-    ''' <summary>
-    ''' Section1 to Section5 map by position to ReportDefinition.Sections(0) through Sections(4).
-    ''' Adding, removing or reordering sections in the .rpt shifts what each property returns. With
-    ''' fewer than five sections, the higher ones throw on access. They are hidden from the property
-    ''' grid and from designer serialization because they come from the loaded definition.
-    ''' </summary>
-    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> Public ReadOnly Property Section1() As CrystalDecisions.CrystalReports.Engine.Section
-        Get
-            Return Me.ReportDefinition.Sections(0)
-        End Get
-    End Property
-
-    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> Public ReadOnly Property Section2() As CrystalDecisions.CrystalReports.Engine.Section
-        Get
-            Return Me.ReportDefinition.Sections(1)
-        End Get
-    End Property
-
-    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> Public ReadOnly Property Section3() As CrystalDecisions.CrystalReports.Engine.Section
-        Get
-            Return Me.ReportDefinition.Sections(2)
-        End Get
-    End Property
-
-    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> Public ReadOnly Property Section4() As CrystalDecisions.CrystalReports.Engine.Section
-        Get
-            Return Me.ReportDefinition.Sections(3)
-        End Get
-    End Property
-
-    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> Public ReadOnly Property Section5() As CrystalDecisions.CrystalReports.Engine.Section
-        Get
-            Return Me.ReportDefinition.Sections(4)
-        End Get
     End Property
 End Class
 
