@@ -55,31 +55,24 @@ Public Class FristWeight
 
     Private Sub LoadLists()
         LoadPending()
-        FillList(ComboBox2, "SELECT Truck_no FROM Truck_Type_Table")
-        FillList(ComboBox4, "SELECT Price FROM Weight_Price_Table")
-        FillList(ComboBox5, "SELECT Driver_name FROM Driver_Table")
-        FillList(ComboBox7, "SELECT Item_Name FROM Material_Table")
-        FillList(ComboBox9, "SELECT Sender_name FROM Sender_Table")
-        FillList(ComboBox13, "SELECT Receiver_name FROM Receiver_Table")
+        ListEditor.LoadIDs(ComboBox2, "SELECT Truck_no FROM Truck_Type_Table")
+        ListEditor.LoadIDs(ComboBox4, "SELECT Price FROM Weight_Price_Table")
+        ListEditor.LoadIDs(ComboBox5, "SELECT Driver_name FROM Driver_Table")
+        ListEditor.LoadIDs(ComboBox7, "SELECT Item_Name FROM Material_Table")
+        ListEditor.LoadIDs(ComboBox9, "SELECT Sender_name FROM Sender_Table")
+        ListEditor.LoadIDs(ComboBox13, "SELECT Receiver_name FROM Receiver_Table")
         ' Dust, weight type, ship name and quantity type offer the values already used.
-        FillList(ComboBox17, "SELECT DISTINCT Dust FROM Weight_Table WHERE Dust <> ''")
-        FillList(ComboBox18, "SELECT DISTINCT Weight_Type FROM Weight_Table WHERE Weight_Type <> ''")
-        FillList(ComboBox19, "SELECT DISTINCT Ship_Name FROM Weight_Table WHERE Ship_Name <> ''")
-        FillList(ComboBox20, "SELECT DISTINCT Quantity_Type FROM Weight_Table WHERE Quantity_Type <> ''")
+        ListEditor.LoadIDs(ComboBox17, "SELECT DISTINCT Dust FROM Weight_Table WHERE Dust <> ''")
+        ListEditor.LoadIDs(ComboBox18, "SELECT DISTINCT Weight_Type FROM Weight_Table WHERE Weight_Type <> ''")
+        ListEditor.LoadIDs(ComboBox19, "SELECT DISTINCT Ship_Name FROM Weight_Table WHERE Ship_Name <> ''")
+        ListEditor.LoadIDs(ComboBox20, "SELECT DISTINCT Quantity_Type FROM Weight_Table WHERE Quantity_Type <> ''")
     End Sub
 
     ''' <summary>ComboBox1 lists the weighings still waiting for their second weight.</summary>
     Private Sub LoadPending()
         Dim weightId As String = ComboBox1.Text
-        FillList(ComboBox1, "SELECT Weight_id FROM Weight_Table WHERE Weight_Status = ? ORDER BY Weight_id", "Pending")
+        ListEditor.LoadIDs(ComboBox1, "SELECT Weight_id FROM Weight_Table WHERE Weight_Status = ? ORDER BY Weight_id", "Pending")
         ComboBox1.Text = weightId
-    End Sub
-
-    Private Sub FillList(combo As ComboBox, query As String, ParamArray values As Object())
-        combo.Items.Clear()
-        For Each row As DataRow In ListEditor.Rows(query, values).Rows
-            combo.Items.Add(row(0).ToString())
-        Next
     End Sub
 
     ''' <summary>Returns whether the command changed a row; a failure is shown.</summary>

@@ -25,8 +25,9 @@ Module ListEditor
         Return table
     End Function
 
-    Public Sub LoadIDs(combo As ComboBox, query As String)
-        Dim table As DataTable = Rows(query)
+    ''' <summary>Lists the first column of a query's rows in a combo.</summary>
+    Public Sub LoadIDs(combo As ComboBox, query As String, ParamArray values() As Object)
+        Dim table As DataTable = Rows(query, values)
         combo.Items.Clear()
         For Each row As DataRow In table.Rows
             combo.Items.Add(row(0).ToString())
