@@ -157,10 +157,18 @@ Public Class FristWeight
         MaterialPriceTypeTXT = weighing("Material_Price_Type").ToString()
     End Sub
 
+    ''' <summary>
+    ''' An empty Weight ID takes the first weight. The second weight is only for an ID in the pending
+    ''' list; one typed rather than picked is loaded first, as picking it does.
+    ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Dim pending As Integer = ComboBox1.FindStringExact(ComboBox1.Text)
         If String.IsNullOrWhiteSpace(ComboBox1.Text) Then
             FirstWeight()
+        ElseIf pending < 0 Then
+            MessageBox.Show("এই ID পেন্ডিং তালিকায় নেই।")
         Else
+            If ComboBox1.SelectedIndex <> pending Then ComboBox1.SelectedIndex = pending
             SecondWeight()
         End If
     End Sub

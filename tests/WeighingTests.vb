@@ -57,6 +57,26 @@ Public Class WeighingTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ATypedIdIsWeighedOnlyWhenPendingAndLoadedFirst()
+        Ui.Run(
+            Sub()
+                Ui.Exec("INSERT INTO Weight_Table (Weight_id, Vhicale, Load_Weight, Load_Operator, Weight_Status) VALUES (7, 'DHA-11', 12340, 'admin', 'Pending'), (8, 'DHA-12', 9000, 'admin', 'Complete')")
+                Dim form As Weight_Manege.FristWeight = OpenWeighing()
+                form.ReadScale("4560 kg" & vbCrLf)
+                form.ComboBox1.Text = "8"
+                form.Button1.PerformClick()
+                Assert.Equal("এই ID পেন্ডিং তালিকায় নেই।", Ui.Messages.Last())
+                Assert.Equal("DHA-12|9000.0|Complete", Ui.Scalar("SELECT Vhicale || '|' || Load_Weight || '|' || Weight_Status FROM Weight_Table WHERE Weight_id = 8"))
+
+                form.Button4.PerformClick()
+                form.ComboBox1.Text = "7"
+                form.Button1.PerformClick()
+                Assert.Equal("DHA-11|12340.0|admin|7780.0|Complete",
+                             Ui.Scalar("SELECT Vhicale || '|' || Load_Weight || '|' || Load_Operator || '|' || Net_Weight || '|' || Weight_Status FROM Weight_Table WHERE Weight_id = 7"))
+            End Sub)
+    End Sub
+
     ' Net is the difference whichever weight is larger; an empty dust is none; the price is per
     ' Mon (40 kg), Ton (1000 kg) or else per kg.
     <Theory>
