@@ -414,7 +414,10 @@ Public Class MenuForm
 
                     Dim rowsAffected As Integer = cmd.ExecuteNonQuery()
                     If rowsAffected > 0 Then
-
+                        ' The picked operator is current at once, as after a login.
+                        CRuserMOD.CRu()
+                        Label1.Text = CRuserMOD.CRusar
+                        SettingToolStripMenuItem.Enabled = (LoginOPToolStripMenuItem.Text = CRuserMOD.CRusar)
                     Else
 
                     End If

@@ -78,8 +78,9 @@ Public Class MenuTests
                 Assert.True(menu.ToolStripComboBox2.Available)
                 menu.ToolStripComboBox2.SelectedItem = "karim"
                 Assert.Equal("karim", Ui.Scalar("SELECT cr FROM Powre_User_Table"))
+                Assert.Equal("karim", menu.Label1.Text)
+                Assert.False(menu.SettingToolStripMenuItem.Enabled)
 
-                Weight_Manege.CRuserMOD.CRu()
                 menu.OparetorPowerToolStripMenuItem.PerformClick()
                 Assert.False(menu.ToolStripComboBox2.Available)
                 Assert.Equal({"ওপশনটি আপনার লিমিটের বাইরে।"}, Ui.Messages)
