@@ -31,13 +31,12 @@ Public Class LoginForm
             End Try
         End Using
 
-        CRuserMOD.CRu()
         MenuForm.CruntOperator()
         If MenuForm.Visible Then
             ' Back from a Logout: the menu is already loaded, so only the operator and the
-            ' privileged Settings item follow the new login.
-            MenuForm.Label1.Text = CRuserMOD.CRusar
-            MenuForm.SettingToolStripMenuItem.Enabled = (MenuForm.LoginOPToolStripMenuItem.Text = CRuserMOD.CRusar)
+            ' privileged Settings item follow the new login. On the first login the menu's load
+            ' reads the operator itself.
+            MenuForm.ShowCurrentOperator()
             MenuForm.Enabled = True
         Else
             MenuForm.Show()

@@ -396,6 +396,16 @@ Public Class MenuForm
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Reads the current operator from Powre_User_Table into CRusar and shows it; Settings is
+    ''' enabled only for the privileged operator. Used after a login and after an Operator Power pick.
+    ''' </summary>
+    Public Sub ShowCurrentOperator()
+        CRuserMOD.CRu()
+        Label1.Text = CRuserMOD.CRusar
+        SettingToolStripMenuItem.Enabled = (LoginOPToolStripMenuItem.Text = CRuserMOD.CRusar)
+    End Sub
+
 
     ''' <summary>
     ''' Fires on every text change, including typing. The UPDATE has no WHERE, so cr is set on every
@@ -415,9 +425,7 @@ Public Class MenuForm
                     Dim rowsAffected As Integer = cmd.ExecuteNonQuery()
                     If rowsAffected > 0 Then
                         ' The picked operator is current at once, as after a login.
-                        CRuserMOD.CRu()
-                        Label1.Text = CRuserMOD.CRusar
-                        SettingToolStripMenuItem.Enabled = (LoginOPToolStripMenuItem.Text = CRuserMOD.CRusar)
+                        ShowCurrentOperator()
                     Else
 
                     End If
