@@ -27,6 +27,8 @@ Public Class ReportDATE
         End If
 
     End Sub
+    ''' <summary>The item the last click on an item fell on.</summary>
+    Private lastClicked As Integer = -1
     ''' <summary>
     ''' IndexFromPoint returns -1 for clicks below the last item, and the range check ignores those.
     ''' </summary>
@@ -36,8 +38,10 @@ Public Class ReportDATE
 
         ' Check if the click was on a valid item (index >= 0 and within range)
         If index >= 0 AndAlso index < CheckedListBox1.Items.Count Then
-            ' Toggle the check state of the item
-            CheckedListBox1.SetItemChecked(index, Not CheckedListBox1.GetItemChecked(index))
+            ' Toggle the check state of the item. The list box toggles an item itself when the
+            ' item clicked before was the same one, so only a click on another item is toggled here.
+            If index <> lastClicked Then CheckedListBox1.SetItemChecked(index, Not CheckedListBox1.GetItemChecked(index))
+            lastClicked = index
         End If
     End Sub
 
@@ -220,9 +224,12 @@ Public Class ReportDATE
         ' Convert the selected columns to HTML table with totals and styles
         Dim htmlData As String = ConvertSelectedColumnsToHtmlTable(GridData, selectedCols)
 
-        ' Load HTML data into the WebBrowser control
+        ' Load HTML data into the WebBrowser control. It loads asynchronously, so the print dialog
+        ' opens once it has loaded.
         WebBrowser1.DocumentText = htmlData
+    End Sub
 
+    Private Sub WebBrowser1_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
         ' Show print dialog in WebBrowser
         Try
             ' Print failures are reported in a message box instead of propagating out of the click

@@ -102,8 +102,9 @@ Public Class SearchForm
         End If
 
 
-        ' Add date range condition
-        Dim query As String = $"SELECT * FROM Weight_Table WHERE Net_weightS BETWEEN #{startDate:MM/dd/yyyy}# AND #{endDate:MM/dd/yyyy}#"
+        ' Add date range condition. The slashes are escaped so that they stay slashes whatever the
+        ' culture's date separator.
+        Dim query As String = $"SELECT * FROM Weight_Table WHERE Net_weightS BETWEEN #{startDate:MM\/dd\/yyyy}# AND #{endDate:MM\/dd\/yyyy}#"
 
         ' If there are conditions for checkboxes, add them to the query
         If searchConditions.Count > 0 Then

@@ -65,6 +65,8 @@ Public Class SenderReport
     End Sub
 
     Private Sub SenderReport_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
+        ' The report document is released with the window that shows it.
+        TryCast(CrystalReportViewer1.ReportSource, ReportDocument)?.Dispose()
         MenuForm.Enabled = True
     End Sub
 

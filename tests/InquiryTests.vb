@@ -29,6 +29,16 @@ Public Class InquiryTests
     End Sub
 
     <Fact>
+    Public Sub SearchFindsTheDaysWeighingsWhateverTheDateSeparator()
+        Ui.Run(
+            Sub()
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("hu-HU")
+                Assert.Equal(2, CType(Searched("DHA-11").DataGridView1.DataSource, DataTable).Rows.Count)
+                Assert.Empty(Ui.Messages)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PrintTotalsTheChosenColumnsAndNeedsOne()
         Ui.Run(
             Sub()
@@ -37,8 +47,25 @@ Public Class InquiryTests
                 report.btnGenerateReport.PerformClick()
                 Assert.Equal({"Please select at least one column to generate the report."}, Ui.Messages)
 
+                ' Each click on an item toggles it, a second click on the same item too.
+                Dim box As CheckedListBox = report.CheckedListBox1
+                Dim click = Sub(column As String)
+                                Dim item As Drawing.Rectangle = box.GetItemRectangle(box.Items.IndexOf(column))
+                                For Each name As String In {"OnMouseDown", "OnMouseUp"}
+                                    GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, {New MouseEventArgs(MouseButtons.Left, 1, item.X + 20, item.Y + 5, 0)})
+                                Next
+                            End Sub
                 Dim chosen As New List(Of String) From {"Vhicale", "Net_Weight"}
-                chosen.ForEach(Sub(c) report.CheckedListBox1.SetItemChecked(report.CheckedListBox1.Items.IndexOf(c), True))
+                click("Vhicale") : click("Vhicale")
+                Assert.Empty(box.CheckedItems)
+                click("Vhicale") : click("Net_Weight")
+                Assert.Equal(chosen, box.CheckedItems.Cast(Of String)())
+
+                ' The page loads asynchronously: the print dialog (which Mono lacks) opens once it has.
+                report.btnGenerateReport.PerformClick()
+                Assert.Single(Ui.Messages)
+                GetType(WebBrowser).GetMethod("OnDocumentCompleted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(report.WebBrowser1, {New WebBrowserDocumentCompletedEventArgs(New Uri("about:blank"))})
+                Assert.StartsWith("Error while generating and printing the report: ", Ui.Messages.Last())
                 ' Mono's WebBrowser keeps no document, so the page the Print button builds is read here.
                 Dim html As String = GetType(Weight_Manege.ReportDATE).GetMethod("ConvertSelectedColumnsToHtmlTable", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(report, {report.GridData, chosen})
                 Assert.Contains("<th>Truck No</th><th>Net Weight</th>", html)
@@ -54,6 +81,12 @@ Public Class InquiryTests
                 form.CheckBox3.Checked = True
                 form.Button3.PerformClick()
                 Assert.StartsWith("Report: CrystalReport1.rpt", Ui.Forms.SenderReport.CrystalReportViewer1.Text)
+
+                ' Closing the window releases its report document.
+                Dim released As Boolean = False
+                AddHandler CType(Ui.Forms.SenderReport.CrystalReportViewer1.ReportSource, ComponentModel.Component).Disposed, Sub() released = True
+                Ui.Forms.SenderReport.Close()
+                Assert.True(released)
             End Sub)
     End Sub
 
