@@ -61,6 +61,9 @@ Public Class Form1
                 End If
             Catch ex As Exception
                 MessageBox.Show("ফিল্টার সেট করতে সমস্যা হয়েছে: " & ex.Message, "ত্রুটি", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                ' Without its filter the report would show every weighing, so it is not shown.
+                rpt.Dispose()
+                Return
             End Try
 
             CrystalReportViewer1.ReportSource = rpt
@@ -74,6 +77,8 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
+        ' The report document is released with the window that shows it.
+        TryCast(CrystalReportViewer1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)?.Dispose()
         ' Closing this window always brings the first weighing screen back.
         FristWeight.Show()
     End Sub
