@@ -19,6 +19,8 @@ Public Class MaterialForm
     Private Sub InsertData()
         ' The next code is fetched on its own connection before this one is opened.
         Dim nextId As String = GetNextDriverId() ' 次の ID を取得
+        ' Without a next code nothing is added.
+        If nextId Is Nothing Then Return
         Dim query As String = "INSERT INTO Material_Table (Item_Id, Item_Name, Item_price, Item_price_Type) VALUES (@Item_Id, @Item_Name, @Item_price, @Item_price_Type)"
 
         Using connection As New OleDbConnection(DBconnection.ConnectionString)
@@ -164,9 +166,10 @@ Public Class MaterialForm
                     End If
                 End Using
             Catch ex As Exception
-                ' A failed query still returns the default "1", so InsertData goes on with that
-                ' code.
+                ' A failed query returns no code, so InsertData adds nothing rather than a second
+                ' "1".
                 MessageBox.Show("আইডি তৈরি করতে সমস্যা হয়েছে: " & ex.Message)
+                nextId = Nothing
             End Try
         End Using
 

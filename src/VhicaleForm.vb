@@ -37,6 +37,8 @@ Public Class VhicaleForm
         ' The next id is read on its own connection before the truck number check, so it is
         ' fetched even when the insert is then refused.
         Dim newDriverId As String = GetNextDriverId()
+        ' Without a next id nothing is added.
+        If newDriverId Is Nothing Then Exit Sub
 
         Dim query As String = "INSERT INTO Truck_Type_Table (id, Truck_no, Wheel,Price) VALUES (@id, @Truck_no, @Wheel,Price)"
 
@@ -197,7 +199,7 @@ Public Class VhicaleForm
     Private Function GetNextDriverId() As String
         Dim nextId As String = "1" ' Default ID if no record exists
         ' For example, a highest id of 7 gives "8". An empty table, a null id or a non-numeric id
-        ' gives "1", and after an error the message is shown and "1" is still returned.
+        ' gives "1", and after an error the message is shown and Nothing is returned.
         Dim query As String = "SELECT TOP 1 id FROM Truck_Type_Table ORDER BY id DESC"
 
         Using connection As New OleDbConnection(DBconnection.ConnectionString)
@@ -214,6 +216,7 @@ Public Class VhicaleForm
                 End Using
             Catch ex As Exception
                 MessageBox.Show("আইডি তৈরি করতে সমস্যা হয়েছে: " & ex.Message)
+                nextId = Nothing
             End Try
         End Using
 
