@@ -368,8 +368,8 @@ Public Class MenuForm
 
     ''' <summary>
     ''' Takes LoginUser from the first row of Powre_User_Table. Every privilege check compares
-    ''' against that value. If there are no rows or an error occurs, the text is left unchanged and
-    ''' no message is shown.
+    ''' against that value. If there are no rows or an error occurs, the text is left unchanged; an
+    ''' error is shown.
     ''' </summary>
     Public Sub CruntOperator()
         Dim query As String = "SELECT * FROM Powre_User_Table"
@@ -390,7 +390,7 @@ Public Class MenuForm
                     End Using
                 End Using
             Catch ex As Exception
-
+                MessageBox.Show("অপারেটর লোড করতে সমস্যা হয়েছে: " & ex.Message)
 
             End Try
         End Using
@@ -408,10 +408,12 @@ Public Class MenuForm
 
 
     ''' <summary>
-    ''' Fires on every text change, including typing. The UPDATE has no WHERE, so cr is set on every
-    ''' row of Powre_User_Table.
+    ''' Fires on every text change, including typing, but writes only a listed operator's name, not
+    ''' a half-typed or erased one. The UPDATE has no WHERE, so cr is set on every row of
+    ''' Powre_User_Table.
     ''' </summary>
     Private Sub ToolStripComboBox2_TextChanged(sender As Object, e As EventArgs) Handles ToolStripComboBox2.TextChanged
+        If Not ToolStripComboBox2.Items.Contains(ToolStripComboBox2.Text) Then Return
 
         Dim query As String = "UPDATE Powre_User_Table SET cr = @cr"
 
