@@ -4,8 +4,8 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class MaterialForm
     Private Sub MaterialForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        LoadDriverData()
-        LoadDriverIDs()
+        LoadMaterialData()
+        LoadMaterialIDs()
     End Sub
 
     Private Sub MaterialForm_Closed(sender As Object, e As EventArgs) Handles Me.Closed
@@ -14,11 +14,11 @@ Public Class MaterialForm
     End Sub
     Private Sub ComboBox1_Click(sender As Object, e As EventArgs) Handles ComboBox1.Click
         ' クリック時のイベント処理（必要に応じて）
-        LoadDriverIDs()
+        LoadMaterialIDs()
     End Sub
     Private Sub InsertData()
         ' The next code is fetched on its own connection before this one is opened.
-        Dim nextId As String = GetNextDriverId() ' 次の ID を取得
+        Dim nextId As String = GetNextMaterialId() ' 次の ID を取得
         ' Without a next code nothing is added.
         If nextId Is Nothing Then Return
         Dim query As String = "INSERT INTO Material_Table (Item_Id, Item_Name, Item_price, Item_price_Type) VALUES (@Item_Id, @Item_Name, @Item_price, @Item_price_Type)"
@@ -45,8 +45,8 @@ Public Class MaterialForm
                     If rowsInserted > 0 Then
                         MessageBox.Show("সফলভাবে সংযুক্ত হয়েছে! নতুন আইডি: " & nextId)
                         ' Only the grid is reloaded. The combo list picks up the new code when
-                        ' LoadDriverIDs runs again, on load or on a combo click.
-                        LoadDriverData() ' DataGridViewを更新
+                        ' LoadMaterialIDs runs again, on load or on a combo click.
+                        LoadMaterialData() ' DataGridViewを更新
                     Else
                         MessageBox.Show("ডাটা সংযুক্ত হয়নি। আবার চেষ্টা করুন।")
                     End If
@@ -57,7 +57,7 @@ Public Class MaterialForm
         End Using
     End Sub
 
-    Private Sub LoadDriverData()
+    Private Sub LoadMaterialData()
         ' Each call replaces the grid's DataSource with a new table of all columns.
         Dim query As String = "SELECT * FROM Material_Table"
 
@@ -87,11 +87,11 @@ Public Class MaterialForm
             InsertData()
         Else
             ' 更新
-            CRupdate()
+            UpdateData()
         End If
     End Sub
 
-    Private Sub SearchDriverData(driverId As String)
+    Private Sub SearchMaterialData(materialId As String)
         Dim query As String = "SELECT * FROM Material_Table WHERE Item_Id = ?"
 
         Using connection As New OleDbConnection(DBconnection.ConnectionString)
@@ -99,7 +99,7 @@ Public Class MaterialForm
                 connection.Open()
 
                 Using command As New OleDbCommand(query, connection)
-                    command.Parameters.AddWithValue("?", driverId) ' パラメータを追加
+                    command.Parameters.AddWithValue("?", materialId) ' パラメータを追加
 
                     Using reader As OleDbDataReader = command.ExecuteReader()
                         ' Only the first matching row is shown.
@@ -123,9 +123,9 @@ Public Class MaterialForm
 
     ' ComboBoxのSelectedIndexChangedイベントで検索処理を追加
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
-        SearchDriverData(ComboBox1.Text) ' 選択されたIDを基に検索
+        SearchMaterialData(ComboBox1.Text) ' 選択されたIDを基に検索
     End Sub
-    Private Sub LoadDriverIDs()
+    Private Sub LoadMaterialIDs()
         Dim query As String = "SELECT Item_Id FROM Material_Table"
 
         Using connection As New OleDbConnection(DBconnection.ConnectionString)
@@ -151,7 +151,7 @@ Public Class MaterialForm
     ''' Uses the top Item_Id as the last code used. If the table is empty or that value is not
     ''' numeric, "1" is returned. If the top code is 41, the result is "42".
     ''' </summary>
-    Private Function GetNextDriverId() As String
+    Private Function GetNextMaterialId() As String
         Dim nextId As String = "1" ' デフォルトのID
         Dim query As String = "SELECT TOP 1 Item_Id FROM Material_Table ORDER BY Item_Id DESC"
 
@@ -195,7 +195,7 @@ Public Class MaterialForm
                     Dim rowsDeleted As Integer = command.ExecuteNonQuery()
                     If rowsDeleted > 0 Then
                         MessageBox.Show("সফলভাবে ডাটা মুছে ফেলা হয়েছে।")
-                        LoadDriverData() ' DataGridViewを更新
+                        LoadMaterialData() ' DataGridViewを更新
                     Else
                         MessageBox.Show("ডাটা মুছে ফেলা হয়নি, আবার চেষ্টা করুন।")
                     End If
@@ -206,7 +206,7 @@ Public Class MaterialForm
         End Using
     End Sub
 
-    Public Sub CRupdate()
+    Public Sub UpdateData()
         Dim query As String = "UPDATE Material_Table SET Item_Name = ?, Item_price = ?, Item_price_Type = ? WHERE Item_Id = ?"
 
         Using connection As New OleDbConnection(DBconnection.ConnectionString)
@@ -226,7 +226,7 @@ Public Class MaterialForm
                     Dim rowsUpdated As Integer = command.ExecuteNonQuery()
                     If rowsUpdated > 0 Then
                         MessageBox.Show("ডেটা সফলভাবে  সেভ হয়েছে।")
-                        LoadDriverData() ' DataGridViewを更新
+                        LoadMaterialData() ' DataGridViewを更新
                     Else
                         MessageBox.Show("আপডেট করা যায়নি, কারণ ID মিলেনি।")
                     End If

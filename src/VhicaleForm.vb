@@ -13,8 +13,8 @@ Public Class VhicaleForm
         Me.Text = Me.Label1.Text + "Information"
         ' The grid is filled before the code list, so each load uses its own connection and a
         ' failure in one does not stop the other.
-        LoadDriverData()
-        LoadDriverIDs()
+        LoadTruckData()
+        LoadTruckIDs()
 
     End Sub
 
@@ -36,9 +36,9 @@ Public Class VhicaleForm
     Private Sub InsertData()
         ' The next id is read on its own connection before the truck number check, so it is
         ' fetched even when the insert is then refused.
-        Dim newDriverId As String = GetNextDriverId()
+        Dim newTruckId As String = GetNextTruckId()
         ' Without a next id nothing is added.
-        If newDriverId Is Nothing Then Exit Sub
+        If newTruckId Is Nothing Then Exit Sub
 
         Dim query As String = "INSERT INTO Truck_Type_Table (id, Truck_no, Wheel,Price) VALUES (@id, @Truck_no, @Wheel,Price)"
 
@@ -57,7 +57,7 @@ Public Class VhicaleForm
 
                 ' Prepare and execute the command
                 Using command As New OleDbCommand(query, connection)
-                    command.Parameters.AddWithValue("@id", newDriverId)
+                    command.Parameters.AddWithValue("@id", newTruckId)
                     command.Parameters.AddWithValue("@Truck_no", TextBox1.Text)
                     command.Parameters.AddWithValue("@Wheel", TextBox2.Text)
                     command.Parameters.AddWithValue("@Price", TextBox3.Text)
@@ -67,9 +67,9 @@ Public Class VhicaleForm
 
                     ' Check if insertion was successful
                     If result > 0 Then
-                        MessageBox.Show("সফলভাবে সংযুক্ত হয়েছে! নতুন আইডি: " & newDriverId)
+                        MessageBox.Show("সফলভাবে সংযুক্ত হয়েছে! নতুন আইডি: " & newTruckId)
                         ' Refresh data after insertion
-                        LoadDriverData()
+                        LoadTruckData()
                     Else
                         MessageBox.Show("ডাটা সংযুক্ত হয়নি। আবার চেষ্টা করুন।")
                     End If
@@ -83,7 +83,7 @@ Public Class VhicaleForm
     ''' Each call binds a fresh table to the grid, so the grid's columns follow whatever columns the
     ''' table has.
     ''' </summary>
-    Private Sub LoadDriverData()
+    Private Sub LoadTruckData()
         Dim query As String = "SELECT * FROM Truck_Type_Table"
 
         ' Create a database connection
@@ -123,13 +123,13 @@ Public Class VhicaleForm
         End If
 
         ' Update the data if ComboBox1.Text is not empty
-        CRupdate()
+        UpdateData()
     End Sub
     ''' <summary>
     ''' Only the first matching row is read. When nothing matches, the boxes keep whatever values
     ''' they held before.
     ''' </summary>
-    Private Sub SearchDriverData(driverId As String)
+    Private Sub SearchTruckData(truckId As String)
         Dim query As String = "SELECT * FROM Truck_Type_Table WHERE id = ?"
         ' Create a database connection
         Using connection As New OleDbConnection(DBconnection.ConnectionString)
@@ -138,10 +138,10 @@ Public Class VhicaleForm
                 ' Open the connection
                 connection.Open()
 
-                ' Prepare the command to search by driver ID
+                ' Prepare the command to search by truck id
                 Using command As New OleDbCommand(query, connection)
                     ' OleDb binds parameters by their order against the "?" marks, not by name.
-                    command.Parameters.AddWithValue("?", driverId) ' Pass the driver ID as a parameter
+                    command.Parameters.AddWithValue("?", truckId) ' Pass the truck id as a parameter
                     Using reader As OleDbDataReader = command.ExecuteReader()
                         ' Check if the reader has any data
                         If reader.Read() Then
@@ -165,10 +165,10 @@ Public Class VhicaleForm
     ''' This runs when an item is picked from the list, so typing a code by hand does not load it.
     ''' </summary>
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
-        ' Call the search function with the selected driver ID from ComboBox1
-        SearchDriverData(ComboBox1.Text)
+        ' Call the search function with the selected truck id from ComboBox1
+        SearchTruckData(ComboBox1.Text)
     End Sub
-    Private Sub LoadDriverIDs()
+    Private Sub LoadTruckIDs()
         Dim query As String = "SELECT id FROM Truck_Type_Table"
         ' Create a database connection
         Using connection As New OleDbConnection(DBconnection.ConnectionString)
@@ -196,7 +196,7 @@ Public Class VhicaleForm
         End Using
     End Sub
 
-    Private Function GetNextDriverId() As String
+    Private Function GetNextTruckId() As String
         Dim nextId As String = "1" ' Default ID if no record exists
         ' For example, a highest id of 7 gives "8". An empty table, a null id or a non-numeric id
         ' gives "1", and after an error the message is shown and Nothing is returned.
@@ -251,7 +251,7 @@ Public Class VhicaleForm
                     If result > 0 Then
                         MessageBox.Show("সফলভাবে ডাটা মুছে ফেলা হয়েছে।")
                         ' Refresh data after deletion
-                        LoadDriverData()
+                        LoadTruckData()
                     Else
                         MessageBox.Show("ডাটা মুছে ফেলা হয়নি, আবার চেষ্টা করুন।")
                     End If
@@ -266,11 +266,11 @@ Public Class VhicaleForm
     Private Sub ComboBox1_Click(sender As Object, e As EventArgs) Handles ComboBox1.Click
         ' The ids are reloaded on every click, so rows added or deleted since the last load
         ' appear.
-        LoadDriverIDs()
+        LoadTruckIDs()
 
     End Sub
 
-    Sub CRupdate()
+    Sub UpdateData()
         Dim query As String = "UPDATE Truck_Type_Table SET Truck_no = ?, Wheel = ?, Price = ?  WHERE id = ?"
 
         Using connection As New OleDbConnection(DBconnection.ConnectionString)
@@ -288,7 +288,7 @@ Public Class VhicaleForm
                     ' A count of 0 means no row has that id, and nothing is inserted in that case.
                     If result > 0 Then
                         MessageBox.Show("ডেটা সফলভাবে  সেভ হয়েছে।")
-                        LoadDriverData() ' Refresh data in DataGridView
+                        LoadTruckData() ' Refresh data in DataGridView
                     Else
                         MessageBox.Show("আপডেট করা যায়নি, কারণ ID মিলেনি।")
                     End If
