@@ -14,14 +14,14 @@ Public Class ResetSLForm
     End Sub
 
     Private Sub ResetSLForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        LoadDriverIDs()
+        LoadLastSerial()
     End Sub
 
     ''' <summary>
     ''' Every row is read, so the box ends with the last row's Last_Serial. An empty table leaves
     ''' the designer value "0".
     ''' </summary>
-    Private Sub LoadDriverIDs()
+    Private Sub LoadLastSerial()
         Dim query As String = "SELECT * FROM Weight_Serial_TBL"
 
         Using connection As New OleDbConnection(DBconnection.ConnectionString)
@@ -42,10 +42,10 @@ Public Class ResetSLForm
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        CRupdate()
+        UpdateSerial()
     End Sub
 
-    Sub CRupdate()
+    Sub UpdateSerial()
 
         ' Only the row with ID 1 is updated. Zero affected rows means that row is missing, and
         ' none is inserted.
