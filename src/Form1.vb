@@ -2,14 +2,14 @@ Public Class Form1
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Dim Data1 As String
+        Dim reportPath As String
         If Label1.Text = "bill1" Then
 
-            Data1 = Application.StartupPath + "\WeightReport.rpt"
+            reportPath = Application.StartupPath + "\WeightReport.rpt"
 
         ElseIf Label1.Text = "bill2" Then
 
-            Data1 = Application.StartupPath + "\WeightReport1.rpt"
+            reportPath = Application.StartupPath + "\WeightReport1.rpt"
         Else
 
             MessageBox.Show("অপরিচিত বিল টাইপ। রিপোর্ট লোড করা সম্ভব হয়নি।", "ত্রুটি", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -32,7 +32,7 @@ Public Class Form1
         Try
 
             Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument()
-            rpt.Load(Data1)
+            rpt.Load(reportPath)
 
             Dim conInfo As New CrystalDecisions.Shared.ConnectionInfo
             conInfo.ServerName = "MS Access Database"
@@ -45,7 +45,7 @@ Public Class Form1
             ' Each report table carries its own logon info, so the Access connection is applied to
             ' every table. Without this, a table keeps the connection stored in the .rpt file.
             For Each table1 As CrystalDecisions.CrystalReports.Engine.Table In rpt.Database.Tables
-                Dim tableInfo As CrystalDecisions.Shared.TableLogOnInfo = CType(table1.LogOnInfo, CrystalDecisions.Shared.TableLogOnInfo)
+                Dim tableInfo As CrystalDecisions.Shared.TableLogOnInfo = table1.LogOnInfo
                 tableInfo.ConnectionInfo = conInfo
                 table1.ApplyLogOnInfo(tableInfo)
             Next
