@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-Imports MySql.Data.MySqlClient
 
 
 Module VeriTOtexModiul
