@@ -157,9 +157,17 @@ Public Class FristWeight
         MaterialPriceTypeTXT = weighing("Material_Price_Type").ToString()
     End Sub
 
+    ' Typing a pending Weight_id loads it as picking it does; the typing goes on after it.
+    Private Sub ComboBox1_TextChanged(sender As Object, e As EventArgs) Handles ComboBox1.TextChanged
+        Dim pending As Integer = ComboBox1.FindStringExact(ComboBox1.Text)
+        If pending < 0 OrElse ComboBox1.SelectedIndex = pending Then Return
+        ComboBox1.SelectedIndex = pending
+        ComboBox1.Select(ComboBox1.Text.Length, 0)
+    End Sub
+
     ''' <summary>
     ''' An empty Weight ID takes the first weight. The second weight is only for an ID in the pending
-    ''' list; one typed rather than picked is loaded first, as picking it does.
+    ''' list.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim pending As Integer = ComboBox1.FindStringExact(ComboBox1.Text)
@@ -168,7 +176,6 @@ Public Class FristWeight
         ElseIf pending < 0 Then
             MessageBox.Show("এই ID পেন্ডিং তালিকায় নেই।")
         Else
-            If ComboBox1.SelectedIndex <> pending Then ComboBox1.SelectedIndex = pending
             SecondWeight()
         End If
     End Sub

@@ -61,7 +61,7 @@ Public Class WeighingTests
     Public Sub ATypedIdIsWeighedOnlyWhenPendingAndLoadedFirst()
         Ui.Run(
             Sub()
-                Ui.Exec("INSERT INTO Weight_Table (Weight_id, Vhicale, Load_Weight, Load_Operator, Weight_Status) VALUES (7, 'DHA-11', 12340, 'admin', 'Pending'), (8, 'DHA-12', 9000, 'admin', 'Complete')")
+                Ui.Exec("INSERT INTO Weight_Table (Weight_id, Vhicale, Load_Weight, Load_Operator, Weight_Status) VALUES (7, 'DHA-11', 12340, 'admin', 'Pending'), (8, 'DHA-12', 9000, 'admin', 'Complete'); UPDATE Weight_Table SET Material_Price = 100, Material_Price_Type = 'kg' WHERE Weight_id = 7")
                 Dim form As Weight_Manege.FristWeight = OpenWeighing()
                 form.ReadScale("4560 kg" & vbCrLf)
                 form.ComboBox1.Text = "8"
@@ -70,10 +70,13 @@ Public Class WeighingTests
                 Assert.Equal("DHA-12|9000.0|Complete", Ui.Scalar("SELECT Vhicale || '|' || Load_Weight || '|' || Weight_Status FROM Weight_Table WHERE Weight_id = 8"))
 
                 form.Button4.PerformClick()
-                form.ComboBox1.Text = "7"
+                ' Typed into the box's edit as keys are, not picked; the dust typed after it is kept.
+                Dim edit As Reflection.FieldInfo = GetType(ComboBox).GetField("textbox_ctrl", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                CType(edit.GetValue(form.ComboBox1), TextBox).Text = "7"
+                form.ComboBox17.Text = "20"
                 form.Button1.PerformClick()
-                Assert.Equal("DHA-11|12340.0|admin|7780.0|Complete",
-                             Ui.Scalar("SELECT Vhicale || '|' || Load_Weight || '|' || Load_Operator || '|' || Net_Weight || '|' || Weight_Status FROM Weight_Table WHERE Weight_id = 7"))
+                Assert.Equal("DHA-11|12340.0|admin|7780.0|20.0|7760.0|776000.0|Complete",
+                             Ui.Scalar("SELECT Vhicale || '|' || Load_Weight || '|' || Load_Operator || '|' || Net_Weight || '|' || Dust || '|' || Real_net || '|' || Total_Price || '|' || Weight_Status FROM Weight_Table WHERE Weight_id = 7"))
             End Sub)
     End Sub
 
